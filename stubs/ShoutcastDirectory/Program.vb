@@ -1,11 +1,13 @@
 ' Stand-in for the Shoutcast directory, which can't be reached from here. It answers the two
 ' requests Form1 makes, newxml.phtml?genre=G and tunein-station.pls?id=N, from stations.xml
-' beside it, on 127.0.0.1 at the port given as its argument, until it is stopped.
+' beside it, reached on 127.0.0.1 at the port given as its argument, until it is stopped.
 Module Program
 
     Sub Main(args As String())
         Dim stations = XElement.Load(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "stations.xml")).Elements("station").ToList()
         Dim listener As New Net.HttpListener()
+        ' Mono's listener matches a prefix against the request's host, the directory's own in the
+        ' proxy-form requests sent here: only the wildcard host takes them.
         listener.Prefixes.Add("http://*:" & args(0) & "/")
         listener.Start()
         Do
