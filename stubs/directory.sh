@@ -1,7 +1,7 @@
 # Sourced by test.sh and start.sh: installs what is missing (Mono, Xvfb), builds and starts the
 # Shoutcast directory stand-in on port 8765 (or PORT), stops it when the caller ends, and points
 # the program at it.
-command -v mono >/dev/null && command -v xvfb-run >/dev/null || { apt-get update && apt-get install -y mono-complete xvfb; }
+command -v mono >/dev/null && command -v xvfb-run >/dev/null || { apt-get update && DEBIAN_FRONTEND=noninteractive apt-get install -y mono-complete xvfb; }
 dotnet build stubs/ShoutcastDirectory -c Release
 port=${PORT:-8765}
 mono stubs/ShoutcastDirectory/bin/Release/net48/ShoutcastDirectory.exe $port &
