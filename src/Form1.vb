@@ -12,7 +12,7 @@ Public Class Form1
             Dim bitsread As Integer
 
             'Adapt Genre to Shoutcast Format
-            Dim url As String = "http://yp.shoutcast.com/sbin/newxml.phtml?genre=" + ComboGenre.Text.Replace(" ", "&")
+            Dim url As String = "http://yp.shoutcast.com/sbin/newxml.phtml?genre=" + Uri.EscapeDataString(ComboGenre.Text)
             Dim userAgent As String = "Mozilla/5.0 (Macintosh; Intel Mac OS X 10_8_2) AppleWebKit/537.17 (KHTML, like Gecko) Chrome/24.0.1309.0 Safari/537.17"
 
             Dim request As System.Net.HttpWebRequest = System.Net.HttpWebRequest.Create(url)
@@ -75,7 +75,7 @@ Public Class Form1
 
     Private Sub DataGrid_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGrid.DoubleClick
 
-        If DataGrid.RowCount > 1 Then
+        If DataGrid.RowCount > 1 AndAlso Not DataGrid.SelectedRows(0).IsNewRow Then
 
             Dim channelID As String = DataGrid.SelectedRows(0).Cells("id").Value.ToString()
             Dim streamsURL As String = "http://yp.shoutcast.com/sbin/tunein-station.pls?id=" & channelID
@@ -97,7 +97,11 @@ Public Class Form1
                 System.IO.File.Delete(streamFILE)
             End If
 
-            My.Computer.Network.DownloadFile(streamsURL, streamFILE, "anonymous", "")
+            Try
+                My.Computer.Network.DownloadFile(streamsURL, streamFILE, "anonymous", "")
+            Catch ex As Exception
+                Exit Sub
+            End Try
 
             If ChkWmp.CheckState = CheckState.Checked Then
                 ConvertPls2Wpl(streamFILE)
@@ -163,7 +167,7 @@ Public Class Form1
         Dim laMusique As String
         ' Entries are written as read and in playlist order; an empty list gives an empty seq.
         For Each laMusique In sArray
-            wMediaPlayerPlaylist.WriteLine(vbTab & vbTab & vbTab & "<media src=""" & laMusique & """/>")
+            wMediaPlayerPlaylist.WriteLine(vbTab & vbTab & vbTab & "<media src=""" & System.Security.SecurityElement.Escape(laMusique) & """/>")
         Next
 
         wMediaPlayerPlaylist.WriteLine(vbTab & vbTab & "</seq>")
@@ -260,7 +264,7 @@ Public Class Form1
     End Sub
 
     Private Sub PictureBox2_Click(sender As Object, e As EventArgs) Handles PictureBox2.Click
-        Dim FacebookLink As String = "http://www.facebook.com/sharer.php?u=" & "http%3A%2F%2Fradiocast.meltabex.net" & "&amp;t=" & "RadioCast%20by%20MeltaBex" & "&amp;src=sp"
+        Dim FacebookLink As String = "http://www.facebook.com/sharer.php?u=" & "http%3A%2F%2Fradiocast.meltabex.net" & "&t=" & "RadioCast%20by%20MeltaBex" & "&src=sp"
         Process.Start(FacebookLink)
     End Sub
 

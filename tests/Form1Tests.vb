@@ -66,8 +66,8 @@ Public Class Form1Tests
             WithoutDirectory(Sub() form.ComboGenre.SelectedItem = "Blues")
             Assert.Equal({"2001"}, Ids(form))
 
-            ' A genre with no station empties the grid.
-            form.ComboGenre.SelectedItem = "Zouk"
+            ' A genre with no station empties the grid; its whole name is asked for, not its first word.
+            form.ComboGenre.SelectedItem = "Alternative Folk"
             Assert.Empty(Ids(form))
         End Using
     End Sub
@@ -81,13 +81,25 @@ Public Class Form1Tests
             Assert.Contains("File1=http://stream.example.org:8000/altnation", playlist)
             Assert.Contains("File2=http://backup.example.org:8000/altnation", playlist)
 
-            ' An id that leaves the program's folder downloads nothing: the stand-in would answer
-            ' 404 and DownloadFile throw.
+            ' With the directory unreachable nothing is written or started, and the program goes on.
+            File.Delete(Path.Combine(folder, "Playlist1001.pls"))
+            WithoutDirectory(Sub() Raise(form.DataGrid, "OnDoubleClick", EventArgs.Empty))
+            Assert.False(File.Exists(Path.Combine(folder, "Playlist1001.pls")))
+
+            ' An id that leaves the program's folder leaves the files where it points as they were.
+            Dim outside = {Path.Combine(folder, "Playlistsub", "1001.pls"), Path.Combine(folder, "..", "1001.pls")}
+            Directory.CreateDirectory(Path.GetDirectoryName(outside(0)))
+            Array.ForEach(outside, Sub(f) File.WriteAllText(f, "kept"))
             Dim stations = CType(form.DataGrid.DataSource, DataTable)
             For Each id In {"sub/1001", "\..\..\1001"}
                 stations.Rows(0)("id") = id
                 Raise(form.DataGrid, "OnDoubleClick", EventArgs.Empty)
             Next
+            Assert.All(outside, Sub(f) Assert.Equal("kept", File.ReadAllText(f)))
+
+            ' A double-click on the grid's empty new row does nothing.
+            form.DataGrid.CurrentCell = form.DataGrid.Rows(form.DataGrid.NewRowIndex).Cells(0)
+            Raise(form.DataGrid, "OnDoubleClick", EventArgs.Empty)
 
             ' So does a double-click on an empty grid.
             form.ComboGenre.SelectedItem = "Zouk"
