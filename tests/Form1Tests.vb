@@ -75,16 +75,17 @@ Public Class Form1Tests
     <Fact>
     Sub DoubleClickDownloadsThePlaylist()
         Using form = ShownForm()
-            File.Delete(Path.Combine(folder, "Playlist1001.pls"))
+            Dim pls = Path.Combine(folder, "Playlist1001.pls")
+            File.Delete(pls)
             Assert.Throws(Of Win32Exception)(Sub() Raise(form.DataGrid, "OnDoubleClick", EventArgs.Empty))
-            Dim playlist = File.ReadAllText(Path.Combine(folder, "Playlist1001.pls"))
+            Dim playlist = File.ReadAllText(pls)
             Assert.Contains("File1=http://stream.example.org:8000/altnation", playlist)
             Assert.Contains("File2=http://backup.example.org:8000/altnation", playlist)
 
             ' With the directory unreachable nothing is written or started, and the program goes on.
-            File.Delete(Path.Combine(folder, "Playlist1001.pls"))
+            File.Delete(pls)
             WithoutDirectory(Sub() Raise(form.DataGrid, "OnDoubleClick", EventArgs.Empty))
-            Assert.False(File.Exists(Path.Combine(folder, "Playlist1001.pls")))
+            Assert.False(File.Exists(pls))
 
             ' An id that leaves the program's folder leaves the files where it points as they were.
             Dim outside = {Path.Combine(folder, "Playlistsub", "1001.pls"), Path.Combine(folder, "..", "1001.pls")}
