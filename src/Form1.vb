@@ -22,7 +22,7 @@ Public Class Form1
 
             Dim stream As System.IO.Stream = response.GetResponseStream()
             Dim streamReader As New System.IO.StreamReader(stream)
-            Dim buffer(256) As [Char]
+            Dim buffer(256) As Char
 
             bitsread = streamReader.Read(buffer, 0, 256)
 
@@ -181,20 +181,9 @@ Public Class Form1
     Private Sub LoadPlaylist(ByVal laPlaylist As String)
 
         Dim athEncoding As Text.Encoding = getFileEncoding(laPlaylist)
-        Dim arLignes() As String = Nothing
-        Dim arElements() As String = Nothing
         Dim sr As IO.StreamReader
         Dim lnePlaylist As String
         Dim p As Integer
-        Dim j As Integer = 0
-
-
-        Try
-            If Not (sr Is Nothing) Then
-                sr.Close()
-            End If
-        Catch ex As Exception
-        End Try
 
         ' These are reference comparisons, which match because getFileEncoding only ever returns
         ' these shared Encoding instances or Nothing.
@@ -222,7 +211,6 @@ Public Class Form1
         sr.Close()
         lnePlaylist = Nothing
         athEncoding = Nothing
-        j = 0
 
     End Sub
 
