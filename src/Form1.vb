@@ -9,7 +9,7 @@ Public Class Form1
         Try
 
             Dim responseData As String = ""
-            Dim bitsread As Integer
+            Dim charsRead As Integer
 
             'Adapt Genre to Shoutcast Format
             Dim url As String = "http://yp.shoutcast.com/sbin/newxml.phtml?genre=" + Uri.EscapeDataString(ComboGenre.Text)
@@ -24,12 +24,12 @@ Public Class Form1
             Dim streamReader As New System.IO.StreamReader(stream)
             Dim buffer(256) As Char
 
-            bitsread = streamReader.Read(buffer, 0, 256)
+            charsRead = streamReader.Read(buffer, 0, 256)
 
-            Do While bitsread > 0
-                Dim out As New String(buffer, 0, bitsread)
+            Do While charsRead > 0
+                Dim out As New String(buffer, 0, charsRead)
                 responseData = responseData + out
-                bitsread = streamReader.Read(buffer, 0, 256)
+                charsRead = streamReader.Read(buffer, 0, 256)
             Loop
 
             streamReader.Close()
@@ -180,16 +180,16 @@ Public Class Form1
 
     Private Sub LoadPlaylist(ByVal laPlaylist As String)
 
-        Dim athEncoding As Text.Encoding = getFileEncoding(laPlaylist)
+        Dim fileEncoding As Text.Encoding = getFileEncoding(laPlaylist)
         Dim sr As IO.StreamReader
         Dim lnePlaylist As String
         Dim p As Integer
 
         ' These are reference comparisons, which match because getFileEncoding only ever returns
         ' these shared Encoding instances or Nothing.
-        If athEncoding Is System.Text.Encoding.Unicode Then
+        If fileEncoding Is System.Text.Encoding.Unicode Then
             sr = New IO.StreamReader(laPlaylist, System.Text.Encoding.Unicode, True)
-        ElseIf athEncoding Is System.Text.Encoding.Default Then
+        ElseIf fileEncoding Is System.Text.Encoding.Default Then
             sr = New IO.StreamReader(laPlaylist, System.Text.Encoding.Default, True)
         Else
             sr = New IO.StreamReader(laPlaylist, System.Text.Encoding.ASCII, True)
@@ -210,13 +210,13 @@ Public Class Form1
 
         sr.Close()
         lnePlaylist = Nothing
-        athEncoding = Nothing
+        fileEncoding = Nothing
 
     End Sub
 
     Private Function getFileEncoding(ByVal fichier As String) As Text.Encoding
 
-        Dim athEncoding As Text.Encoding = Nothing
+        Dim fileEncoding As Text.Encoding = Nothing
         Dim testFS As New IO.FileStream(fichier, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.Read)
 
         Try
@@ -226,15 +226,15 @@ Public Class Form1
                 ' UTF-8, UTF-16 LE/BE and UTF-32 BE marks all map to Unicode. The readers are
                 ' opened with BOM detection on, so a marked file is still decoded by its own mark.
                 If (bomTest(0) = &HEF And bomTest(1) = &HBB And bomTest(2) = &HBF) Or (bomTest(0) = &HFF And bomTest(1) = &HFE) Or (bomTest(0) = &HFE And bomTest(1) = &HFF) Or (bomTest(0) = &H0 And bomTest(1) = &H0 And bomTest(2) = &HFE And bomTest(3) = &HFF) Then
-                    athEncoding = System.Text.Encoding.Unicode
+                    fileEncoding = System.Text.Encoding.Unicode
                 Else
-                    athEncoding = System.Text.Encoding.Default
+                    fileEncoding = System.Text.Encoding.Default
                 End If
                 testFS.Seek(0, IO.SeekOrigin.Begin)
             Else
                 ' A failure in the Try returns Nothing, which LoadPlaylist treats the same as
                 ' ASCII.
-                athEncoding = System.Text.Encoding.ASCII
+                fileEncoding = System.Text.Encoding.ASCII
             End If
 
         Catch ex As Exception
@@ -243,7 +243,7 @@ Public Class Form1
             testFS.Dispose()
             testFS = Nothing
         End Try
-        Return athEncoding
+        Return fileEncoding
 
     End Function
 
