@@ -1,7 +1,3 @@
-Imports System.ComponentModel
-Imports System.IO
-Imports System.Text.RegularExpressions
-
 ' Needs the directory stand-in of stubs/ reached through http_proxy, and MONO_IOMAP=all (test.sh).
 ' Under Mono the hand-off to the desktop's player or browser throws Win32Exception: a job that
 ' reaches it lets exactly that through, and what it computed before is checked.
