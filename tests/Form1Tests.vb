@@ -53,10 +53,11 @@ Public Class Form1Tests
     <Fact>
     Sub BrowseGenre()
         Using form = ShownForm()
-            File.Delete(Path.Combine(folder, "podcast.xml"))
+            Dim podcast = Path.Combine(folder, "podcast.xml")
+            File.Delete(podcast)
             form.ComboGenre.SelectedItem = "Jazz"
             Assert.Equal({"2001"}, Ids(form))
-            Assert.Contains("Smooth Jazz Lounge", File.ReadAllText(Path.Combine(folder, "podcast.xml")))
+            Assert.Contains("Smooth Jazz Lounge", File.ReadAllText(podcast))
 
             ' With the directory unreachable the grid keeps its rows.
             WithoutDirectory(Sub() form.ComboGenre.SelectedItem = "Blues")
@@ -107,10 +108,11 @@ Public Class Form1Tests
     <Fact>
     Sub TickedBoxWritesTheWplPlaylist()
         Using form = ShownForm()
-            File.Delete(Path.Combine(folder, "Playlist1001.pls.wpl"))
+            Dim wplFile = Path.Combine(folder, "Playlist1001.pls.wpl")
+            File.Delete(wplFile)
             form.ChkWmp.Checked = True
             Assert.Throws(Of Win32Exception)(Sub() Raise(form.DataGrid, "OnDoubleClick", EventArgs.Empty))
-            Dim wpl = File.ReadAllText(Path.Combine(folder, "Playlist1001.pls.wpl"))
+            Dim wpl = File.ReadAllText(wplFile)
             Dim sources = Regex.Matches(wpl, "<media src=""(.*)""/>").Cast(Of Match)().Select(Function(m) m.Groups(1).Value)
             Assert.Equal({"http://stream.example.org:8000/altnation", "http://backup.example.org:8000/altnation"}, sources)
         End Using
